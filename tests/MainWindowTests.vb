@@ -18,14 +18,14 @@ Public Class MainWindowTests
     <Fact>
     Public Sub Sampling_DragFromSwatchFollowsPointerAndCopiesHexOnRelease()
         Using app As New RunningApp()
-            app.ShowColouredWindow(Color.FromArgb(51, 102, 153), New Rectangle(400, 300, 200, 200))
+            app.ShowColouredWindow(Color.FromArgb(171, 205, 239), New Rectangle(400, 300, 200, 200))
             app.PressAt(app.ScreenPoint(app.Main.pnlColor))
             app.Xdo("mousemove", 500, 400)
             Dim duringDrag As String() = app.Readout()
             app.Xdo("mouseup", 1)
 
-            Assert.Equal({"500 x 400", "51", "102", "153", "336699", "336699"}, duringDrag)
-            Assert.Equal("336699", app.ClipboardText())
+            Assert.Equal({"500 x 400", "171", "205", "239", "ABCDEF", "ABCDEF"}, duringDrag)
+            Assert.Equal("ABCDEF", app.ClipboardText())
         End Using
     End Sub
 
@@ -85,18 +85,21 @@ Public Class MainWindowTests
         Using app As New RunningApp()
             Dim w As Form1 = app.Main
             Const message As String = "0 ～ 255 の整数を入力して下さい。"
-            For Each bad As String In {"256", ""}
-                app.TypeInto(w.txtG, bad)
-                If bad = "" Then app.Xdo("key", "BackSpace")
+            For Each box As TextBox In {w.txtR, w.txtG, w.txtB}
+                app.TypeInto(box, "256")
                 app.Xdo("key", "Tab")
-                Assert.Equal(message, app.Ui(Function() w.ErrorProvider1.GetError(w.txtG)))
-                Assert.Same(w.txtG, app.Ui(Function() w.ActiveControl))
+                Assert.Equal(message, app.Ui(Function() w.ErrorProvider1.GetError(box)))
+                Assert.Same(box, app.Ui(Function() w.ActiveControl))
+                app.TypeInto(box, "0")
+                app.Xdo("key", "Tab")
+                Assert.Equal("", app.Ui(Function() w.ErrorProvider1.GetError(box)))
             Next
+            Assert.Equal("000000", app.Ui(Function() w.txtHtml.Text))
 
-            app.TypeInto(w.txtG, "0")
-            app.Xdo("key", "Tab")
-            Assert.Equal("", app.Ui(Function() w.ErrorProvider1.GetError(w.txtG)))
-            Assert.Equal("CC00CC", app.Ui(Function() w.txtHtml.Text))
+            app.TypeInto(w.txtG, "1")
+            app.Xdo("key", "BackSpace", "Tab")
+            Assert.Equal(message, app.Ui(Function() w.ErrorProvider1.GetError(w.txtG)))
+            Assert.Same(w.txtG, app.Ui(Function() w.ActiveControl))
         End Using
     End Sub
 
@@ -104,9 +107,11 @@ Public Class MainWindowTests
     Public Sub KeyFilters_RgbTakesDigitsAndBackspaceHexTakesHexDigitsOnly()
         Using app As New RunningApp()
             Dim w As Form1 = app.Main
-            app.TypeInto(w.txtB, "1x2")
-            app.Xdo("key", "BackSpace")
-            Assert.Equal("1", app.Ui(Function() w.txtB.Text))
+            For Each box As TextBox In {w.txtR, w.txtG, w.txtB}
+                app.TypeInto(box, "1x2")
+                app.Xdo("key", "BackSpace")
+                Assert.Equal("1", app.Ui(Function() box.Text))
+            Next
 
             app.TypeInto(w.txtHtml, "aG9fz0")
             Assert.Equal("a9f0", app.Ui(Function() w.txtHtml.Text))
