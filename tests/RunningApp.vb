@@ -68,9 +68,9 @@ Public NotInheritable Class RunningApp
         Ui(Sub() Return)
     End Sub
 
-    ''' <summary>The screen point at the centre of a control, or at an offset from its corner.</summary>
-    Public Function ScreenPoint(ByVal c As Control, Optional ByVal x As Integer = -1, Optional ByVal y As Integer = -1) As Point
-        Return Ui(Function() c.PointToScreen(New Point(If(x < 0, c.Width \ 2, x), If(y < 0, c.Height \ 2, y))))
+    ''' <summary>The screen point at the centre of a control.</summary>
+    Public Function ScreenPoint(ByVal c As Control) As Point
+        Return Ui(Function() c.PointToScreen(New Point(c.Width \ 2, c.Height \ 2)))
     End Function
 
     Public Sub Xdo(ByVal ParamArray args() As Object)
@@ -98,14 +98,10 @@ Public NotInheritable Class RunningApp
     End Function
 
     ''' <summary>A borderless window of one colour at a fixed place, something to sample.</summary>
-    Public Function ShowColouredWindow(ByVal colour As Color, ByVal bounds As Rectangle) As Form
-        Return Ui(Function()
-                      Dim f As New Form With {.FormBorderStyle = FormBorderStyle.None, .StartPosition = FormStartPosition.Manual,
-                                              .Bounds = bounds, .BackColor = colour, .ShowInTaskbar = False}
-                      f.Show()
-                      Return f
-                  End Function)
-    End Function
+    Public Sub ShowColouredWindow(ByVal colour As Color, ByVal bounds As Rectangle)
+        Ui(Sub() Call New Form With {.FormBorderStyle = FormBorderStyle.None, .StartPosition = FormStartPosition.Manual,
+                                     .Bounds = bounds, .BackColor = colour, .ShowInTaskbar = False}.Show())
+    End Sub
 
     Private Shared Function Run(ByVal program As String, ByVal arguments As String) As String
         Dim info As New ProcessStartInfo(program, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
