@@ -34,15 +34,13 @@ intptr_t GetDC(intptr_t hwnd)
 /* One channel of an X pixel, scaled to 0-255 by the visual's mask for that channel. */
 static unsigned int channel(unsigned long pixel, unsigned long mask)
 {
-    unsigned long max;
     if (mask == 0)
         return 0;
     while ((mask & 1) == 0) {
         mask >>= 1;
         pixel >>= 1;
     }
-    max = mask;
-    return (unsigned int)((pixel & mask) * 255 / max);
+    return (unsigned int)((pixel & mask) * 255 / mask);
 }
 
 /* The pixel at (x, y) as a COLORREF (0x00BBGGRR), or CLR_INVALID outside the drawable. */
