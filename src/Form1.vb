@@ -85,10 +85,12 @@ Public Class Form1
 
         Me.lblCoord.Text = System.Windows.Forms.Control.MousePosition.X & " x " & System.Windows.Forms.Control.MousePosition.Y
         ' GetPixel returns a COLORREF with red in the low byte, and FromWin32 unpacks it. So
-        ' 0x00CC8844 gives R=68, G=136, B=204. The pixel is read separately for each channel.
-        Me.txtR.Text = System.Drawing.ColorTranslator.FromWin32(GetPixel(hdc, MousePosition.X, MousePosition.Y)).R.ToString
-        Me.txtG.Text = System.Drawing.ColorTranslator.FromWin32(GetPixel(hdc, MousePosition.X, MousePosition.Y)).G.ToString
-        Me.txtB.Text = System.Drawing.ColorTranslator.FromWin32(GetPixel(hdc, MousePosition.X, MousePosition.Y)).B.ToString
+        ' 0x00CC8844 gives R=68, G=136, B=204. The pixel is read once, so all three channels come
+        ' from the same point even while the pointer moves.
+        Dim pixel As Color = System.Drawing.ColorTranslator.FromWin32(GetPixel(hdc, MousePosition.X, MousePosition.Y))
+        Me.txtR.Text = pixel.R.ToString
+        Me.txtG.Text = pixel.G.ToString
+        Me.txtB.Text = pixel.B.ToString
 
         Me.strHtml = ""
         ' Convert.ToString(n, 16) gives lowercase digits with no padding. Prefixing "0" and
