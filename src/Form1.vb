@@ -203,6 +203,7 @@ Public Class Form1
         pnlColor.Focus()
         Dim gfrmVer As New fclsVersion
         gfrmVer.ShowDialog(Me)
+        gfrmVer.Dispose()
     End Sub
 
     Private Sub GetCapture(ByVal intX As Integer, ByVal intY As Integer)
@@ -239,6 +240,7 @@ Public Class Form1
         Me.Height = gintLHeight
 
         'キャプチャーしたイメージを代入する 
+        If picPreview.Image IsNot Nothing Then picPreview.Image.Dispose()
         picPreview.Image = New Bitmap(intWidth, intHeringt)
         'Bitmap画像からGraphicsオブジェクトを作成 
         gr = Graphics.FromImage(picPreview.Image)
@@ -248,6 +250,7 @@ Public Class Form1
         gr.DrawImage(bmpImage, 0, 0, intWidth, intHeringt)
         'リソースを解放する 
         gr.Dispose()
+        bmpImage.Dispose()
 
     End Sub
 
@@ -272,6 +275,7 @@ Public Class Form1
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         '戻す
         Me.Height = gintHeight
+        If Me.picPreview.Image IsNot Nothing Then Me.picPreview.Image.Dispose()
         Me.picPreview.Image = Nothing     'キャプチャーイメージを開放
 
     End Sub
@@ -467,6 +471,7 @@ Public Class Form1
         End If
 
         pnlColor.Focus()
+        dlg.Dispose()
 
 
     End Sub
@@ -477,6 +482,7 @@ Public Class Form1
 
         Dim gfrmDlg As New fclsCrlPalette
         gfrmDlg.ShowDialog(Me)
+        gfrmDlg.Dispose()
 
     End Sub
 End Class
