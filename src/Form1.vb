@@ -125,11 +125,11 @@ Public Class Form1
         ' names are the namespace plus the file name and must match the embedded icons exactly.
         ' Otherwise GetManifestResourceStream returns Nothing and the Icon constructor throws.
         Select Case True
-            Case CBool(Me.optCur2.Checked)
+            Case Me.optCur2.Checked
                 ico = New System.Drawing.Icon(ass.GetManifestResourceStream("GetColor.cur2.ico"))
-            Case CBool(Me.optCur3.Checked)
+            Case Me.optCur3.Checked
                 ico = New System.Drawing.Icon(ass.GetManifestResourceStream("GetColor.cur3.ico"))
-            Case CBool(Me.optCur4.Checked)
+            Case Me.optCur4.Checked
                 ico = New System.Drawing.Icon(ass.GetManifestResourceStream("GetColor.cur4.ico"))
             Case Else
                 ico = New System.Drawing.Icon(ass.GetManifestResourceStream("GetColor.cur1.ico"))
@@ -152,18 +152,18 @@ Public Class Form1
         Me.Timer1.Stop()
         '  色の部分を
         '下部に表示するテキストとクリップボードに書き込みを行う。
-        Clipboard.SetDataObject(CType(Me.txtHtml.Text, Object), True)
+        Clipboard.SetDataObject(Me.txtHtml.Text, True)
 
     End Sub
 
 
     Private Sub optUper_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optUper.CheckedChanged
-        If CBool(Me.optUper.Checked) = True Then
+        If Me.optUper.Checked Then
             Me.txtHtml.Text = Me.txtHtml.Text.ToLower
         Else
             Me.txtHtml.Text = Me.txtHtml.Text.ToUpper
         End If
-        Clipboard.SetDataObject(CType(Me.txtHtml.Text, Object), True)
+        Clipboard.SetDataObject(Me.txtHtml.Text, True)
         pnlColor.Focus()
     End Sub
 
@@ -429,7 +429,7 @@ Public Class Form1
             End If
 
             Me.lblCoord.Text = "Hand-operated"
-            Clipboard.SetDataObject(CType(Me.txtHtml.Text, Object), True)
+            Clipboard.SetDataObject(Me.txtHtml.Text, True)
 
         Catch ex As Exception
             Return False
@@ -466,7 +466,7 @@ Public Class Form1
             End If
 
             Me.lblCoord.Text = "Hand-operated"
-            Clipboard.SetDataObject(CType(Me.txtHtml.Text, Object), True)
+            Clipboard.SetDataObject(Me.txtHtml.Text, True)
 
         End If
 
