@@ -226,28 +226,28 @@ Public Class Form1
         End Using
 
         Dim intWidth As Integer
-        Dim intHeringt As Integer
+        Dim intHeight As Integer
         Dim gr As Graphics
         ' Panel1 is 190x190 in the designer, so the 60x60 capture is enlarged about 3.2 times.
         intWidth = Me.Panel1.Width
-        intHeringt = Me.Panel1.Height
+        intHeight = Me.Panel1.Height
 
         'PictureBoxの大きさを調節 
         picPreview.Width = intWidth
-        picPreview.Height = intHeringt
+        picPreview.Height = intHeight
         ' Expands the form so the preview panel becomes visible; the close button shrinks it
         ' again.
         Me.Height = gintLHeight
 
         'キャプチャーしたイメージを代入する 
         If picPreview.Image IsNot Nothing Then picPreview.Image.Dispose()
-        picPreview.Image = New Bitmap(intWidth, intHeringt)
+        picPreview.Image = New Bitmap(intWidth, intHeight)
         'Bitmap画像からGraphicsオブジェクトを作成 
         gr = Graphics.FromImage(picPreview.Image)
         '補間方法として最近傍補間を指定する 
         gr.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.NearestNeighbor
         '画像を拡大して描画する 
-        gr.DrawImage(bmpImage, 0, 0, intWidth, intHeringt)
+        gr.DrawImage(bmpImage, 0, 0, intWidth, intHeight)
         'リソースを解放する 
         gr.Dispose()
         bmpImage.Dispose()
