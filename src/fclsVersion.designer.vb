@@ -23,7 +23,7 @@ Partial Class fclsVersion
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents btnCose As System.Windows.Forms.Button
+    Friend WithEvents btnClose As System.Windows.Forms.Button
     Friend WithEvents Label2 As System.Windows.Forms.Label
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -35,7 +35,7 @@ Partial Class fclsVersion
         Me.Label3 = New System.Windows.Forms.Label
         Me.Label4 = New System.Windows.Forms.Label
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
-        Me.btnCose = New System.Windows.Forms.Button
+        Me.btnClose = New System.Windows.Forms.Button
         Me.Label2 = New System.Windows.Forms.Label
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupBox1.SuspendLayout()
@@ -120,7 +120,7 @@ Partial Class fclsVersion
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.btnCose)
+        Me.GroupBox1.Controls.Add(Me.btnClose)
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Location = New System.Drawing.Point(-8, 129)
         Me.GroupBox1.Name = "GroupBox1"
@@ -128,15 +128,15 @@ Partial Class fclsVersion
         Me.GroupBox1.TabIndex = 0
         Me.GroupBox1.TabStop = False
         '
-        'btnCose
+        'btnClose
         '
-        Me.btnCose.BackColor = System.Drawing.SystemColors.Control
-        Me.btnCose.Location = New System.Drawing.Point(84, 70)
-        Me.btnCose.Name = "btnCose"
-        Me.btnCose.Size = New System.Drawing.Size(75, 20)
-        Me.btnCose.TabIndex = 0
-        Me.btnCose.Text = "閉じる"
-        Me.btnCose.UseVisualStyleBackColor = False
+        Me.btnClose.BackColor = System.Drawing.SystemColors.Control
+        Me.btnClose.Location = New System.Drawing.Point(84, 70)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(75, 20)
+        Me.btnClose.TabIndex = 0
+        Me.btnClose.Text = "閉じる"
+        Me.btnClose.UseVisualStyleBackColor = False
         '
         'Label2
         '

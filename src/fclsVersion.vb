@@ -29,8 +29,8 @@ Public Class fclsVersion
     End Sub
 #End Region
 
-#Region "Conserve Button"
-    Private Sub btnCose_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCose.Click
+#Region "Close Button"
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 #End Region

@@ -93,7 +93,7 @@ Public Class DialogTests
             ' The tests build the program with file version 2.3.4.5; the designer text is Ver.1.0.0.
             Assert.Equal("Ver.2.3.4", app.Ui(Function() version.lblVersion.Text))
 
-            app.ClickAt(app.ScreenPoint(version.btnCose))
+            app.ClickAt(app.ScreenPoint(version.btnClose))
             Assert.False(app.Ui(Function() version.Visible), "the dialog closed")
         End Using
     End Sub
