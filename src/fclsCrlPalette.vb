@@ -1,6 +1,6 @@
 Public Class fclsCrlPalette
 
-    Private flg As Boolean = False
+    Private mblnLoaded As Boolean = False
     ''' <summary>
     ''' Holds 273 swatches (indices 0 to 272), laid out as 13 rows of 21.
     ''' </summary>
@@ -11,21 +11,21 @@ Public Class fclsCrlPalette
     Private mintB As Integer = 0
 
     Private Sub fclsCrlPalette_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim LastNo As Integer = -1
-        Dim LastNo_ As Integer = 0
+        Dim intRow As Integer = -1
+        Dim intCol As Integer = 0
         For i As Integer = 0 To UBound(mobjPnl)
-            LastNo_ += 1
-            ' Each multiple of 21 starts a new row; LastNo starts at -1 so index 0 lands in row 0.
+            intCol += 1
+            ' Each multiple of 21 starts a new row; intRow starts at -1 so index 0 lands in row 0.
             If i Mod 21 = 0 Then
-                LastNo += 1
-                LastNo_ = 0
+                intRow += 1
+                intCol = 0
             End If
 
             mobjPnl(i) = New Panel
             With mobjPnl(i)
                 ' Swatches sit on a 16-pixel pitch below the 25-pixel toolbar panel; index 22 (row
                 ' 1, column 1) goes to (17, 41).
-                .Location = New Point((LastNo_ * 16) + 1, (LastNo * 16) + 25)
+                .Location = New Point((intCol * 16) + 1, (intRow * 16) + 25)
                 .Size = New Size(15, 15)
                 .BackColor = Color.FromArgb(255, 255, 255)
                 .Name = "pnl_" & i
@@ -39,13 +39,13 @@ Public Class fclsCrlPalette
         mdlColorPattern.SetColorCube(mobjPnl)
         ' Set only after the swatches exist, so an earlier SelectedIndexChanged does not paint an
         ' array of Nothing.
-        flg = True
+        mblnLoaded = True
     End Sub
 
     Private Sub cmbType_SelectedIndexChanged( _
         ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbType.SelectedIndexChanged
 
-        If Not flg Then
+        If Not mblnLoaded Then
             Exit Sub
         End If
 
