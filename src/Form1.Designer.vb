@@ -31,7 +31,7 @@ Partial Class Form1
         Me.Label7 = New System.Windows.Forms.Label
         Me.pnlColor = New System.Windows.Forms.Panel
         Me.txtHtml = New System.Windows.Forms.TextBox
-        Me.optUper = New System.Windows.Forms.CheckBox
+        Me.optLower = New System.Windows.Forms.CheckBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.ImageList1 = New System.Windows.Forms.ImageList(Me.components)
         Me.optCur1 = New System.Windows.Forms.CheckBox
@@ -148,17 +148,17 @@ Partial Class Form1
         Me.txtHtml.TabIndex = 10
         Me.txtHtml.Text = "CCCCCC"
         '
-        'optUper
+        'optLower
         '
-        Me.optUper.Appearance = System.Windows.Forms.Appearance.Button
-        Me.optUper.AutoSize = True
-        Me.optUper.Location = New System.Drawing.Point(108, 51)
-        Me.optUper.Name = "optUper"
-        Me.optUper.Size = New System.Drawing.Size(35, 22)
-        Me.optUper.TabIndex = 11
-        Me.optUper.TabStop = False
-        Me.optUper.Text = "A/a"
-        Me.optUper.UseVisualStyleBackColor = True
+        Me.optLower.Appearance = System.Windows.Forms.Appearance.Button
+        Me.optLower.AutoSize = True
+        Me.optLower.Location = New System.Drawing.Point(108, 51)
+        Me.optLower.Name = "optLower"
+        Me.optLower.Size = New System.Drawing.Size(35, 22)
+        Me.optLower.TabIndex = 11
+        Me.optLower.TabStop = False
+        Me.optLower.Text = "A/a"
+        Me.optLower.UseVisualStyleBackColor = True
         '
         'Label1
         '
@@ -319,7 +319,7 @@ Partial Class Form1
         Me.Controls.Add(Me.txtHtml)
         Me.Controls.Add(Me.optCur1)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.optUper)
+        Me.Controls.Add(Me.optLower)
         Me.Controls.Add(Me.pnlColor)
         Me.Controls.Add(Me.txtB)
         Me.Controls.Add(Me.txtG)
@@ -350,7 +350,7 @@ Partial Class Form1
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents pnlColor As System.Windows.Forms.Panel
     Friend WithEvents txtHtml As System.Windows.Forms.TextBox
-    Friend WithEvents optUper As System.Windows.Forms.CheckBox
+    Friend WithEvents optLower As System.Windows.Forms.CheckBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
     Friend WithEvents optCur1 As System.Windows.Forms.CheckBox

@@ -99,9 +99,9 @@ Public Class Form1
         Me.strHtml = Me.strHtml & Microsoft.VisualBasic.Right("0" & Convert.ToString(CInt(Me.txtG.Text), 16), 2)
         Me.strHtml = Me.strHtml & Microsoft.VisualBasic.Right("0" & Convert.ToString(CInt(Me.txtB.Text), 16), 2)
 
-        ' optUper works the reverse of its name: unchecked means uppercase, checked means
-        ' lowercase. The same rule is repeated wherever the hex text is set.
-        If Me.optUper.Checked = False Then
+        ' optLower checked means lowercase, unchecked means uppercase. The same rule is repeated
+        ' wherever the hex text is set.
+        If Me.optLower.Checked = False Then
             Me.strHtml = Me.strHtml.ToUpper
         End If
         Me.txtHtml.Text = strHtml
@@ -157,8 +157,8 @@ Public Class Form1
     End Sub
 
 
-    Private Sub optUper_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optUper.CheckedChanged
-        If Me.optUper.Checked Then
+    Private Sub optLower_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optLower.CheckedChanged
+        If Me.optLower.Checked Then
             Me.txtHtml.Text = Me.txtHtml.Text.ToLower
         Else
             Me.txtHtml.Text = Me.txtHtml.Text.ToUpper
@@ -422,7 +422,7 @@ Public Class Form1
             End If
 
             ' The case rule is applied again after either conversion.
-            If Me.optUper.Checked = False Then
+            If Me.optLower.Checked = False Then
                 Me.txtHtml.Text = Me.txtHtml.Text.ToUpper
             Else
                 Me.txtHtml.Text = Me.txtHtml.Text.ToLower
@@ -459,7 +459,7 @@ Public Class Form1
             Me.strHtml = Me.strHtml & Microsoft.VisualBasic.Right("0" & Convert.ToString(CInt(Me.txtB.Text), 16), 2)
             Me.txtHtml.Text = strHtml
 
-            If Me.optUper.Checked = False Then
+            If Me.optLower.Checked = False Then
                 Me.txtHtml.Text = Me.txtHtml.Text.ToUpper
             Else
                 Me.txtHtml.Text = Me.txtHtml.Text.ToLower

@@ -71,7 +71,7 @@ Public Class fclsCrlPalette
             .txtR.Text = mintR.ToString
             .txtG.Text = mintG.ToString
             .txtB.Text = mintB.ToString
-            If Not .optUper.Checked Then
+            If Not .optLower.Checked Then
                 .txtHtml.Text = mstrHtml.ToUpper
             Else
                 .txtHtml.Text = mstrHtml.ToLower

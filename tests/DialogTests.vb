@@ -72,7 +72,7 @@ Public Class DialogTests
     <Fact>
     Public Sub Palette_HoverPreviewsASwatchAndClickSendsItInTheChosenCase()
         Using app As New RunningApp()
-            app.ClickAt(app.ScreenPoint(app.Main.optUper))
+            app.ClickAt(app.ScreenPoint(app.Main.optLower))
             Dim palette As fclsCrlPalette = CType(OpenDialog(app, app.Main.btnColorPalette, "ColorPalette"), fclsCrlPalette)
             Dim swatch As Point = app.ScreenPoint(app.Ui(Function() palette.Controls("pnl_40")))
             app.Xdo("mousemove", swatch.X, swatch.Y)

@@ -139,7 +139,7 @@ Public Class MainWindowTests
     Public Sub CaseButton_PressedGivesLowercaseReleasedUppercaseAndCopiesEach()
         Using app As New RunningApp()
             Dim w As Form1 = app.Main
-            app.ClickAt(app.ScreenPoint(w.optUper))
+            app.ClickAt(app.ScreenPoint(w.optLower))
             Assert.Equal("cccccc", app.Ui(Function() w.txtHtml.Text))
             Assert.Equal("cccccc", app.ClipboardText())
 
@@ -148,7 +148,7 @@ Public Class MainWindowTests
             app.Xdo("key", "Tab")
             Assert.Equal("abcccc", app.Ui(Function() w.txtHtml.Text))
 
-            app.ClickAt(app.ScreenPoint(w.optUper))
+            app.ClickAt(app.ScreenPoint(w.optLower))
             Assert.Equal("ABCCCC", app.Ui(Function() w.txtHtml.Text))
             Assert.Equal("ABCCCC", app.ClipboardText())
         End Using
