@@ -2,7 +2,7 @@ Imports Xunit
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>Jobs of the main window, each through Form1 as My.Application starts it.</summary>
+''' <summary>Tests of the main window, each through Form1 as My.Application starts it.</summary>
 Public Class MainWindowTests
 
     <Fact>
